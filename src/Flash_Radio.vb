@@ -37,6 +37,26 @@ Public Class Flash_Radio
         Return sb.ToString().ToLower
     End Function
 
+    Private Sub BTN_Flash_Radio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        If Not ADB_Folder = "" Then
+            If CB_MD5.Checked = True And Not MD5CalcFile(TB_radio_Location.Text) = LCase(TB_MD5.Text) Then
+                MsgBox("The MD5 of the radio file does not match the MD5 given")
+                Exit Sub
+            End If
+            CMD_CMDS.Add(ADB_Drive)
+            CMD_CMDS.Add("cd/")
+            CMD_CMDS.Add("cd/" & ADB_Folder)
+            CMD_CMDS.Add("fastboot flash radio """ & radio_Drive & "/" & radio_Folder & """")
+            Dim t As New System.Threading.Thread(AddressOf Form1.GETCMD)
+            t.Start()
+
+        Else
+            MsgBox("Please specify your ADB Folder")
+        End If
+
+    End Sub
+
     Private Sub BTN_radio_Browse_Click(sender As System.Object, e As System.EventArgs) Handles BTN_radio_Browse.Click
         Dim File As New OpenFileDialog
         With File
