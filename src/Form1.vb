@@ -390,7 +390,7 @@ Public Class Form1
         For Each foundFile As String In My.Computer.FileSystem.GetFiles _
             (TB_Sync_PC.Text, _
             Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.*")
-            Dim FilenameOnly As String = foundFile.Replace(TB_Sync_PC.Text & "\", "")
+            Dim FilenameOnly As String = foundFile.Replace(TB_Sync_PC.Text & IO.Path.DirectorySeparatorChar, "")
             FilesInFolder.Add(FilenameOnly)
             SimpleFilenames.Add(FilenameOnly)
 
