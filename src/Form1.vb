@@ -174,6 +174,11 @@ Public Class Form1
     'Process to run all commands
     Public Sub GETCMD()
         Dim proCMD As New Process
+        Dim CMDS As ArrayList
+        SyncLock CMD_CMDS.SyncRoot
+            CMDS = CMD_CMDS.Clone
+            CMD_CMDS.Clear()
+        End SyncLock
 
         Dim sICMD As New ProcessStartInfo("cmd")
 
@@ -186,7 +191,7 @@ Public Class Form1
         Dim sOUT As IO.StreamReader = proCMD.StandardOutput
         Dim sIN As IO.StreamWriter = proCMD.StandardInput
 
-        For Each cmd As Object In CMD_CMDS
+        For Each cmd As Object In CMDS
             sIN.WriteLine(cmd)
 
 
@@ -199,7 +204,7 @@ Public Class Form1
         End If
         sIN.Close()
         sOUT.Close()
-        CMD_CMDS.Clear()
+        proCMD.Close()
         Show_MSG = True
     End Sub
 

@@ -13,7 +13,7 @@ Module Module1
     Public radio_Folder As String
 
 
-    Public CMD_CMDS As New ArrayList
+    Public CMD_CMDS As ArrayList = ArrayList.Synchronized(New ArrayList)
     Public CMD_Feedback As String
 
 

@@ -44,6 +44,23 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub AdbRebootRecovery_WaitingForDevice_LeavesNextButtonItsOwnCommands()
+        Mode = "bootloader"
+        Dim main = Start()
+        main.TB_zImage_Location.Text = MakeFile("zImage", "kernel")
+        zImage_Drive = "C:" : zImage_Folder = "fw/zImage"
+        WaitFor(Function() main.BTN_FB_Flash_zImage.Enabled)
+        Show_MSG = False
+        main.BTN_ADB_Reboot_Recovery.PerformClick()
+        WaitFor(Function() File.Exists(Path.Combine(Phone, "adb-server")))
+        Run(main.BTN_FB_Flash_zImage)
+        Assert.Equal("kernel", Partition("zimage"))
+        Show_MSG = False
+        Mode = "booted"
+        WaitFor(Function() Mode = "recovery" AndAlso Show_MSG)
+    End Sub
+
+    <Fact>
     Public Sub PushBcm4329_LandsInSystemLibModules()
         Dim main = Start()
         main.TB_bcm4329_Location.Text = MakeFile("bcm4329.ko", "module")
