@@ -343,7 +343,7 @@ Public Class Form1
             CMD_CMDS.Add("cd/")
             CMD_CMDS.Add("cd/" & ADB_Folder)
             CMD_CMDS.Add("adb remount")
-            CMD_CMDS.Add("adb push """ & ADB_Push_Drive & "/" & ADB_Push_Folder & """ " & TB_ADB_Push_To.Text)
+            CMD_CMDS.Add("adb push """ & ADB_Push_Drive & "/" & ADB_Push_Folder & """ """ & TB_ADB_Push_To.Text & """")
             CMD_CMDS.Add("adb kill-server")
             Dim t As New System.Threading.Thread(AddressOf GETCMD)
             t.Start()
@@ -395,7 +395,7 @@ Public Class Form1
         For Each foundFile As String In My.Computer.FileSystem.GetFiles _
             (TB_Sync_PC.Text, _
             Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.*")
-            Dim FilenameOnly As String = foundFile.Replace(TB_Sync_PC.Text & IO.Path.DirectorySeparatorChar, "")
+            Dim FilenameOnly As String = foundFile.Replace(TB_Sync_PC.Text & IO.Path.DirectorySeparatorChar, "").Replace("\", "/")
             FilesInFolder.Add(FilenameOnly)
             SimpleFilenames.Add(FilenameOnly)
 
@@ -415,7 +415,7 @@ Public Class Form1
         CMD_CMDS.Add(ADB_Drive)
         CMD_CMDS.Add("cd/")
         CMD_CMDS.Add("cd/" & ADB_Folder)
-        CMD_CMDS.Add("adb shell find " & TB_Sync_Android.Text & " -type f")
+        CMD_CMDS.Add("adb shell find """ & TB_Sync_Android.Text & """ -type f")
         CMD_CMDS.Add("adb kill-server")
         GETCMD()
         Dim CMD_CMD_TRIM As String = Mid(CMD_Feedback, (CMD_Feedback.LastIndexOf("*") + 2)).TrimStart
@@ -461,7 +461,7 @@ Public Class Form1
         CMD_CMDS.Add(ADB_Drive)
         CMD_CMDS.Add("cd/")
         CMD_CMDS.Add("cd/" & ADB_Folder)
-        CMD_CMDS.Add("adb shell rm -r " & TB_Sync_Android.Text & "/ADBGUI.txt")
+        CMD_CMDS.Add("adb shell rm -r """ & TB_Sync_Android.Text & "/ADBGUI.txt""")
 
         For Each item In adb_FilesInFolder
             item = item.replace("\", "/")
