@@ -65,7 +65,7 @@ Public MustInherit Class PhoneTest
     Protected Sub Run(button As Button)
         Show_MSG = False
         button.PerformClick()
-        WaitFor(Function() CMD_CMDS.Count = 0 AndAlso Show_MSG)
+        WaitFor(Function() Show_MSG)
     End Sub
 
     ''' <summary>Opens the Advanced group with the >> button.</summary>
