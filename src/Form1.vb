@@ -65,7 +65,7 @@ Public Class Form1
             CMD_CMDS.Add("cd/")
             CMD_CMDS.Add("cd/" & ADB_Folder)
             CMD_CMDS.Add("adb remount")
-            CMD_CMDS.Add("adb push """ & bcm4349_Drive & "/" & bcm4349_Folder & """ /system/lib/modules")
+            CMD_CMDS.Add("adb push """ & bcm4329_Drive & "/" & bcm4329_Folder & """ /system/lib/modules")
             CMD_CMDS.Add("adb kill-server")
             Dim t As New System.Threading.Thread(AddressOf GETCMD)
             t.Start()
@@ -149,8 +149,8 @@ Public Class Form1
         End With
         If BrowseBcm4329.FileName <> "" Then
             TB_bcm4329_Location.Text = BrowseBcm4329.FileName
-            bcm4349_Drive = Strings.Left(TB_bcm4329_Location.Text, 2)
-            bcm4349_Folder = Mid((TB_bcm4329_Location.Text), 4).Replace("\", "/")
+            bcm4329_Drive = Strings.Left(TB_bcm4329_Location.Text, 2)
+            bcm4329_Folder = Mid((TB_bcm4329_Location.Text), 4).Replace("\", "/")
         End If
     End Sub
     'Browse for zImage
@@ -209,7 +209,7 @@ Public Class Form1
     End Sub
 
     Private Sub TMR_Enable_Cont_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMR_Enable_Conts.Tick
-        If bcm4349_Folder = "" Then
+        If bcm4329_Folder = "" Then
             BTN_ADB_push_bcm4329.Enabled = False
         Else
             BTN_ADB_push_bcm4329.Enabled = True

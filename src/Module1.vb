@@ -3,8 +3,8 @@ Module Module1
     Public ADB_Drive As String
     Public ADB_Folder As String
 
-    Public bcm4349_Drive As String
-    Public bcm4349_Folder As String
+    Public bcm4329_Drive As String
+    Public bcm4329_Folder As String
 
     Public zImage_Drive As String
     Public zImage_Folder As String

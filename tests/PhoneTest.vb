@@ -25,7 +25,7 @@ Public MustInherit Class PhoneTest
         Environment.SetEnvironmentVariable("DRIVES_DIR", Base)
         Environment.SetEnvironmentVariable("PHONE_DIR", Phone)
         My.Computer.Registry.SetValue(Registry_Location, "ADB Location", "C:\AndroidSDK\Tools")
-        bcm4349_Folder = "" : zImage_Folder = "" : radio_Folder = ""
+        bcm4329_Folder = "" : zImage_Folder = "" : radio_Folder = ""
         CMD_CMDS.Clear()
         Show_MSG = True
     End Sub

@@ -27,7 +27,7 @@ Public Class RuleTests
     Public Sub Timer_EnablesFlashButtonsOnceChosen()
         Dim main = Start()
         WaitFor(Function() Not main.BTN_ADB_push_bcm4329.Enabled AndAlso Not main.BTN_FB_Flash_zImage.Enabled)
-        bcm4349_Folder = "fw/bcm4329.ko"
+        bcm4329_Folder = "fw/bcm4329.ko"
         WaitFor(Function() main.BTN_ADB_push_bcm4329.Enabled)
         zImage_Folder = "fw/zImage"
         WaitFor(Function() main.BTN_FB_Flash_zImage.Enabled)
