@@ -17,8 +17,6 @@ Public Class ControlsCollection
     End Property
 
     Private Class ControlWalker
-        Private mContainer As Object
-
         Public Sub New(ByVal Container As Object)
             Dim walker As ControlWalker
             ' Late-bound calls let any object with HasChildren and Controls be walked.
