@@ -58,8 +58,8 @@ Public Class Flash_Radio
     End Sub
 
     Private Sub BTN_radio_Browse_Click(sender As System.Object, e As System.EventArgs) Handles BTN_radio_Browse.Click
-        Dim File As New OpenFileDialog
-        With File
+        Dim BrowseRadio As New OpenFileDialog
+        With BrowseRadio
             .InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Desktop)
             .Title = "Locate your radio file"
             .Multiselect = False
@@ -69,8 +69,8 @@ Public Class Flash_Radio
 
 
         ' The dialog result is ignored, so a cancel is detected by FileName staying "".
-        If Not File.FileName = "" Then
-            TB_radio_Location.Text = File.FileName
+        If Not BrowseRadio.FileName = "" Then
+            TB_radio_Location.Text = BrowseRadio.FileName
             ' Assumes a drive-letter path. "C:\fw\radio.img" gives drive "C:" and folder
             ' "fw/radio.img".
             radio_Drive = Microsoft.VisualBasic.Left(TB_radio_Location.Text, 2)
