@@ -208,7 +208,7 @@ Public Class Form1
         Show_MSG = True
     End Sub
 
-    Private Sub TMR_Enable_Cont_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMR_Enable_Conts.Tick
+    Private Sub TMR_Enable_Conts_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TMR_Enable_Conts.Tick
         If bcm4329_Folder = "" Then
             BTN_ADB_push_bcm4329.Enabled = False
         Else
