@@ -418,27 +418,27 @@ Public Class Form1
         CMD_CMDS.Add("adb shell find """ & TB_Sync_Android.Text & """ -type f")
         CMD_CMDS.Add("adb kill-server")
         GETCMD()
-        Dim CMD_CMD_TRIM As String = Mid(CMD_Feedback, (CMD_Feedback.LastIndexOf("*") + 2)).TrimStart
+        Dim adb_FileList As String = Mid(CMD_Feedback, (CMD_Feedback.LastIndexOf("*") + 2)).TrimStart
 
-        CMD_CMD_TRIM = Strings.Left(CMD_CMD_TRIM, (CMD_CMD_TRIM.IndexOf(":") - 2)).TrimEnd
+        adb_FileList = Strings.Left(adb_FileList, (adb_FileList.IndexOf(":") - 2)).TrimEnd
 
         If TB_Sync_Android.Text.EndsWith("/") Then
-            CMD_CMD_TRIM = CMD_CMD_TRIM.Replace(TB_Sync_Android.Text, "")
+            adb_FileList = adb_FileList.Replace(TB_Sync_Android.Text, "")
         Else
-            CMD_CMD_TRIM = CMD_CMD_TRIM.Replace(TB_Sync_Android.Text & "/", "")
+            adb_FileList = adb_FileList.Replace(TB_Sync_Android.Text & "/", "")
 
         End If
-        My.Computer.FileSystem.WriteAllText(TempFile, CMD_CMD_TRIM, False)
+        My.Computer.FileSystem.WriteAllText(TempFile, adb_FileList, False)
         Dim objReader As New System.IO.StreamReader(TempFile)
-        Dim test As String
+        Dim line As String
         Try
-            test = objReader.ReadLine()
-            Do Until test Is Nothing
-                test = test.Trim()
-                If test.Length > 0 Then
-                    adb_FilesInFolder.Add(test)
+            line = objReader.ReadLine()
+            Do Until line Is Nothing
+                line = line.Trim()
+                If line.Length > 0 Then
+                    adb_FilesInFolder.Add(line)
                 End If
-                test = objReader.ReadLine()
+                line = objReader.ReadLine()
             Loop
             objReader.Close()
         Catch ex As Exception
@@ -477,22 +477,22 @@ Public Class Form1
         Next
         For Each item In FilesInFolder
             item = item.replace("\", "/")
-            Dim temp1 As String = item
-            Dim temp2 As String = ""
-            Do While temp1.Contains("/")
-                If temp2 = "" Then
-                    CMD_CMDS.Add("adb shell mkdir """ & TB_Sync_Android.Text & "/" & Strings.Left(temp1, temp1.IndexOf("/")) & """")
-                    temp2 = Strings.Left(temp1, temp1.IndexOf("/"))
-                    temp1 = Mid(temp1, (temp1.IndexOf("/") + 2))
+            Dim RestOfPath As String = item
+            Dim PhoneSubfolder As String = ""
+            Do While RestOfPath.Contains("/")
+                If PhoneSubfolder = "" Then
+                    CMD_CMDS.Add("adb shell mkdir """ & TB_Sync_Android.Text & "/" & Strings.Left(RestOfPath, RestOfPath.IndexOf("/")) & """")
+                    PhoneSubfolder = Strings.Left(RestOfPath, RestOfPath.IndexOf("/"))
+                    RestOfPath = Mid(RestOfPath, (RestOfPath.IndexOf("/") + 2))
                 Else
-                    CMD_CMDS.Add("adb shell mkdir """ & TB_Sync_Android.Text & "/" & temp2 & "/" & Strings.Left(temp1, temp1.IndexOf("/")) & """")
-                    temp2 = temp2 & "/" & Strings.Left(temp1, temp1.IndexOf("/"))
-                    temp1 = Mid(temp1, (temp1.IndexOf("/") + 2))
+                    CMD_CMDS.Add("adb shell mkdir """ & TB_Sync_Android.Text & "/" & PhoneSubfolder & "/" & Strings.Left(RestOfPath, RestOfPath.IndexOf("/")) & """")
+                    PhoneSubfolder = PhoneSubfolder & "/" & Strings.Left(RestOfPath, RestOfPath.IndexOf("/"))
+                    RestOfPath = Mid(RestOfPath, (RestOfPath.IndexOf("/") + 2))
                 End If
             Loop
 
-            If Not temp2 = "" Then
-                CMD_CMDS.Add("adb push """ & TB_Sync_PC.Text & "/" & item & """" & " " & """" & TB_Sync_Android.Text & "/" & temp2 & """")
+            If Not PhoneSubfolder = "" Then
+                CMD_CMDS.Add("adb push """ & TB_Sync_PC.Text & "/" & item & """" & " " & """" & TB_Sync_Android.Text & "/" & PhoneSubfolder & """")
             Else
                 CMD_CMDS.Add("adb push """ & TB_Sync_PC.Text & "/" & item & """" & " " & """" & TB_Sync_Android.Text & """")
             End If
