@@ -29,7 +29,7 @@ Public Class Form1
         lbl_version.Text = Application.ProductVersion
     End Sub
     'Browse for ADB
-    Private Sub BTN_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_ADB_Browse.Click
+    Private Sub BTN_ADB_Browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_ADB_Browse.Click
         Dim BrowseForFolder As New FolderBrowserDialog
 
         With BrowseForFolder
